@@ -1,0 +1,4 @@
+Partial Class AWGControlPanel
+    Inherits System.Windows.Forms.Form
+
+End Class
