@@ -183,6 +183,14 @@ namespace IxmeVia
 			this._Initialize_();
 		}
 
+		protected override void OnSizeChanged(EventArgs e)
+		{
+			this.m_DisplayWidth = base.Width;
+			this.m_DisplayHeight = base.Height;
+			this.Flag_SizeChanged = true;
+			base.OnSizeChanged(e);
+		}
+
 		protected override void OnVisibleChanged(EventArgs e)
 		{
 			this._Initialize_();
@@ -195,6 +203,7 @@ namespace IxmeVia
 			bool flag = this.Flag_grInitialized;
 			if (flag)
 			{
+				this.gr.ReleaseHdc();
 				this.gr.Dispose();
 			}
 			this.gr = base.CreateGraphics();
@@ -208,6 +217,7 @@ namespace IxmeVia
 			bool flag = this.Flag_grInitialized;
 			if (flag)
 			{
+				this.gr.ReleaseHdc();
 				this.gr.Dispose();
 			}
 			this.Flag_grInitialized = false;

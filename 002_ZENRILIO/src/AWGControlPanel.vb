@@ -310,6 +310,8 @@ Partial Public Class AWGControlPanel
 
     Private Sub FinalizeVariables()
 
+        MainDisplay._Finalize_()
+
     End Sub
 
 #End Region
