@@ -2,6 +2,7 @@
 # Builds everything, then runs it against the stand-ins in stubs/ (see README.md):
 #   ./run.sh test      all the tests
 #   ./run.sh start     the program
+#   ./run.sh example   IxmeVia's image example
 set -euo pipefail
 cd "$(dirname "$0")"
 here=$PWD
@@ -33,5 +34,6 @@ screen() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a "$@"; fi; }
 case "${1:-}" in
     test) xvfb-run -a dotnet test AWG.slnx --no-build -nologo ;;
     start) screen mono 002_ZENRILIO/src/bin/Debug/net48/ZENRILIO.exe ;;
-    *) echo "usage: $0 test|start" >&2; exit 2 ;;
+    example) screen mono 001_IxmeVia/example/bin/Debug/net48/ImageExample.exe ;;
+    *) echo "usage: $0 test|start|example" >&2; exit 2 ;;
 esac

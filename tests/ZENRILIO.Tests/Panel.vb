@@ -26,6 +26,31 @@ Friend Module Panel
         Return form
     End Function
 
+    ''' <summary>
+    ''' Waits for the port scan to list the device stand-in, then clicks Open.
+    ''' </summary>
+    Sub Connect(ByVal form As ZENRILIO.AWGControlPanel)
+        WaitFor(Function() form.COMPortsList.Items.Count > 0)
+        form.Button_OpenDevice.PerformClick()
+        Assert.True(ZENRILIO.Flag_AWGConnected)
+    End Sub
+
+    ''' <summary>
+    ''' Types a command into the command box and presses Enter.
+    ''' </summary>
+    Sub TypeCommand(ByVal form As ZENRILIO.AWGControlPanel, ByVal command As String)
+        form.TextBox_Command.Text = command
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(form.TextBox_Command, New Object() {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    ''' <summary>
+    ''' Sends a signal to the device stand-in that run.sh started, such as STOP or CONT.
+    ''' </summary>
+    Sub SignalDevice(ByVal signal As String)
+        Process.Start("kill", "-" & signal & " " & Environment.GetEnvironmentVariable("AWG_DEVICE_PID")).WaitForExit()
+    End Sub
+
     Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10)
         Dim deadline As Date = Date.Now.AddSeconds(seconds)
         Do Until condition()

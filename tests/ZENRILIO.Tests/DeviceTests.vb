@@ -1,0 +1,103 @@
+Public Class DeviceTests
+
+    <Fact>
+    Sub ThePortScanListsTheUnit()
+        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
+        Try
+            Panel.WaitFor(Function() form.COMPortsList.Items.Count > 0)
+            Assert.StartsWith("/dev/ttyUSB", form.COMPortsList.Text)
+            Assert.Equal("1 AWG connected.", form.ToolStripStatusLabel_DeviceConnection.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub OpenReadsTheUnitAndCloseLetsItGo()
+        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
+        Try
+            Panel.Connect(form)
+            Panel.TypeCommand(form, "ao= 1 1234")
+            form.Button_OpenDevice.PerformClick()
+            Assert.Equal("AWG is disconnected", form.ToolStripStatusLabel_DeviceConnection.Text)
+            Assert.Equal("Open", form.Button_OpenDevice.Text)
+
+            form.Button_OpenDevice.PerformClick()
+            Assert.Equal("AWG is connected", form.ToolStripStatusLabel_DeviceConnection.Text)
+            Assert.Equal("Close", form.Button_OpenDevice.Text)
+            Assert.Equal(New Object() {"CH A", "CH B", "CH C", "CH D"}, form.ComboBox_WFMChannel.Items.Cast(Of Object)())
+            Assert.Equal(1234D, form.NumericUpDown_AO_1.Value)
+            Assert.Equal("1.234 V", form.Label_voltage_AO1.Text)
+            Assert.Equal("SN:230001", form.TextBox_AWGSN.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub ACommandTypedGoesOutWithItsAnswer()
+        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
+        Try
+            Panel.Connect(form)
+            Panel.TypeCommand(form, "mdnm?")
+            Assert.Equal("AWG2300", form.TextBox_Answer.Text)
+            Assert.EndsWith("mdnm?" & vbCrLf, form.TextBox_CommandHistory.Text)
+            Panel.TypeCommand(form, "hello?")
+            Assert.Equal("ERR", form.TextBox_Answer.Text)
+        Finally
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub AUnitThatStopsAnsweringIsClosed()
+        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
+        Try
+            Panel.Connect(form)
+            Panel.SignalDevice("STOP")
+            Panel.TypeCommand(form, "sn?")
+            Assert.False(ZENRILIO.Flag_AWGConnected)
+            Assert.False(form.SerialPort_AWG.IsOpen)
+            Assert.Equal("Open", form.Button_OpenDevice.Text)
+        Finally
+            Panel.SignalDevice("CONT")
+            ' The unit now answers the command it missed; that late answer is taken off the line.
+            Threading.Thread.Sleep(500)
+            form.SerialPort_AWG.Open()
+            form.SerialPort_AWG.DiscardInBuffer()
+            form.SerialPort_AWG.Close()
+            form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub TheAboutBoxShowsTheConnectedUnit()
+        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
+        Dim shown As String() = Nothing
+        Dim look As New Timer With {.Interval = 100}
+        AddHandler look.Tick,
+            Sub()
+                For Each open As Form In Application.OpenForms
+                    Dim about As ZENRILIO.AboutBox = TryCast(open, ZENRILIO.AboutBox)
+                    If about IsNot Nothing AndAlso about.Visible Then
+                        look.Stop()
+                        shown = {about.LabelProductName.Text, about.LabelModelNumber.Text, about.LabelFWVersion.Text,
+                                 about.LabelSerialNumber.Text, about.LabelCompanyName.Text}
+                        about.Close()
+                        Exit For
+                    End If
+                Next
+            End Sub
+        Try
+            Panel.Connect(form)
+            form.MainTabControl.SelectedTab = form.TabPage1
+            look.Start()
+            form.Button_About.PerformClick()
+            Assert.Equal({"LORVARA AWG", "Model Name: AWG2300", "Firmware Version: 1.0", "Serial Number: 230001", "LORVARA"}, shown)
+        Finally
+            look.Dispose()
+            form.Close()
+        End Try
+    End Sub
+
+End Class
