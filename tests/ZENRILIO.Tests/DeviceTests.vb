@@ -74,24 +74,17 @@ Public Class DeviceTests
     Sub TheAboutBoxShowsTheConnectedUnit()
         Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
         Dim shown As String() = Nothing
-        Dim look As New Timer With {.Interval = 100}
-        AddHandler look.Tick,
+        Dim look As Timer = Panel.Later(
+            Function() Application.OpenForms.OfType(Of ZENRILIO.AboutBox)().Any(Function(about) about.Visible),
             Sub()
-                For Each open As Form In Application.OpenForms
-                    Dim about As ZENRILIO.AboutBox = TryCast(open, ZENRILIO.AboutBox)
-                    If about IsNot Nothing AndAlso about.Visible Then
-                        look.Stop()
-                        shown = {about.LabelProductName.Text, about.LabelModelNumber.Text, about.LabelFWVersion.Text,
-                                 about.LabelSerialNumber.Text, about.LabelCompanyName.Text}
-                        about.Close()
-                        Exit For
-                    End If
-                Next
-            End Sub
+                Dim about As ZENRILIO.AboutBox = Application.OpenForms.OfType(Of ZENRILIO.AboutBox)().First()
+                shown = {about.LabelProductName.Text, about.LabelModelNumber.Text, about.LabelFWVersion.Text,
+                         about.LabelSerialNumber.Text, about.LabelCompanyName.Text}
+                about.Close()
+            End Sub)
         Try
             Panel.Connect(form)
             form.MainTabControl.SelectedTab = form.TabPage1
-            look.Start()
             form.Button_About.PerformClick()
             Assert.Equal({"LORVARA AWG", "Model Name: AWG2300", "Firmware Version: 1.0", "Serial Number: 230001", "LORVARA"}, shown)
         Finally

@@ -51,6 +51,30 @@ Friend Module Panel
         Process.Start("kill", "-" & signal & " " & Environment.GetEnvironmentVariable("AWG_DEVICE_PID")).WaitForExit()
     End Sub
 
+    ''' <summary>
+    ''' The commands the panel has sent since its history box was last cleared.
+    ''' </summary>
+    Function Sent(ByVal form As ZENRILIO.AWGControlPanel) As String()
+        Return form.TextBox_CommandHistory.Text.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    ''' <summary>
+    ''' Runs an action from the message loop once a condition holds: for a dialog, or a loop that a
+    ''' click starts and only another click ends.
+    ''' </summary>
+    Function Later(ByVal condition As Func(Of Boolean), ByVal action As Action) As Timer
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                If condition() Then
+                    timer.Stop()
+                    action()
+                End If
+            End Sub
+        timer.Start()
+        Return timer
+    End Function
+
     Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10)
         Dim deadline As Date = Date.Now.AddSeconds(seconds)
         Do Until condition()
