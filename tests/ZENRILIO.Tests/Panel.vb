@@ -17,10 +17,16 @@ End Class
 Friend Module Panel
 
     ''' <summary>
-    ''' Starts the panel as a new process would, with no serial ports seen yet.
+    ''' Starts the panel as a new process would, with no serial ports seen yet and the flags of
+    ''' the panel's check boxes off.
     ''' </summary>
     Function Start() As ZENRILIO.AWGControlPanel
         ZENRILIO.TotalNumPorts = 0
+        ZENRILIO.Flag_AIReadContinuous = False
+        ZENRILIO.Flag_ContinuousDIO = False
+        ZENRILIO.Flag_DIOByteMode = False
+        ZENRILIO.DIO_dir_byte = 0
+        ZENRILIO.DIO_dir_bit3 = 0
         Dim form As ZENRILIO.AWGControlPanel = New StartedApplication().CreateMainForm()
         form.Show()
         Return form
