@@ -13,6 +13,14 @@ for lib in gdi32 LORVARA_Library ptymodem; do
 done
 dotnet build AWG.slnx -nologo -v quiet
 
+export LD_LIBRARY_PATH=$here/stubs/bin MONO_IOMAP=all
+screen() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a "$@"; fi; }
+case "${1:-}" in
+    test | start) ;;
+    example) screen mono 001_IxmeVia/example/bin/Debug/net48/ImageExample.exe; exit ;;
+    *) echo "usage: $0 test|start|example" >&2; exit 2 ;;
+esac
+
 # The device stand-in answers on one end of a pseudo-terminal pair; the other end is linked where
 # the program looks for serial ports.
 n=0
@@ -22,18 +30,14 @@ socat "pty,raw,echo=0,link=/dev/ttyUSB$n" "pty,raw,echo=0,link=$work/device" &
 socat=$!
 while [ ! -e "$work/device" ]; do sleep 0.1; done
 device_log=/dev/stdout
-[ "${1:-}" = start ] || device_log=stubs/bin/AWGDevice.log
+[ "$1" = start ] || device_log=stubs/bin/AWGDevice.log
 mono stubs/AWGDevice/bin/Debug/net48/AWGDevice.exe "$work/device" > "$device_log" &
 device=$!
 trap 'kill $device $socat 2>/dev/null; wait 2>/dev/null; rm -rf "$work"' EXIT
+export AWG_DEVICE_PID=$device LD_PRELOAD=$here/stubs/bin/libptymodem.so
 
-export AWG_DEVICE_PID=$device MONO_IOMAP=all
-export LD_LIBRARY_PATH=$here/stubs/bin LD_PRELOAD=$here/stubs/bin/libptymodem.so
-screen() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a "$@"; fi; }
-
-case "${1:-}" in
-    test) xvfb-run -a dotnet test AWG.slnx --no-build -nologo ;;
-    start) screen mono 002_ZENRILIO/src/bin/Debug/net48/ZENRILIO.exe ;;
-    example) screen mono 001_IxmeVia/example/bin/Debug/net48/ImageExample.exe ;;
-    *) echo "usage: $0 test|start|example" >&2; exit 2 ;;
-esac
+if [ "$1" = test ]; then
+    xvfb-run -a dotnet test AWG.slnx --no-build -nologo
+else
+    screen mono 002_ZENRILIO/src/bin/Debug/net48/ZENRILIO.exe
+fi
