@@ -4,29 +4,25 @@ Public Class DisplayTests
 
     <Fact>
     Sub ThePanelDrawsTheWaveformsIntoItsCanvasOnPaint()
-        Dim form As ZENRILIO.AWGControlPanel = Panel.Start()
-        Try
-            Panel.Connect(form)
-            For i As Integer = 0 To ZENRILIO.TotalWfmPoints - 1
-                ZENRILIO.WFM_Data(0, i) = 16383
-                For ch As Integer = 1 To 3
-                    ZENRILIO.WFM_Data(ch, i) = 0
+        Panel.WithUnit(
+            Sub(form)
+                For i As Integer = 0 To ZENRILIO.TotalWfmPoints - 1
+                    ZENRILIO.WFM_Data(0, i) = 16383
+                    For ch As Integer = 1 To 3
+                        ZENRILIO.WFM_Data(ch, i) = 0
+                    Next
                 Next
-            Next
-            ZENRILIO.DisplayMode = 0
-            form.MainDisplay.Invalidate()
+                ZENRILIO.DisplayMode = 0
+                form.MainDisplay.Invalidate()
 
-            ' Full scale draws at 98% of the height and code 0 at 2%; the canvas is bottom-up.
-            Dim display As IxmeVia.IxmeVia = form.MainDisplay
-            Dim x As Integer = display.Width \ 2
-            Dim top As Integer = CInt(display.Height * 0.98)
-            Panel.WaitFor(Function() Panel.Pixel(display, x, top).ToArgb() = Color.Yellow.ToArgb())
-            Assert.Equal(Color.DodgerBlue.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.02)).ToArgb())
-            Assert.Equal(Color.DimGray.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.5)).ToArgb())
-            Assert.Equal(Color.Black.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.75)).ToArgb())
-        Finally
-            form.Close()
-        End Try
+                ' Full scale draws at 98% of the height and code 0 at 2%; the canvas is bottom-up.
+                Dim display As IxmeVia.IxmeVia = form.MainDisplay
+                Dim x As Integer = display.Width \ 2
+                Panel.WaitFor(Function() Panel.Pixel(display, x, CInt(display.Height * 0.98)).ToArgb() = Color.Yellow.ToArgb())
+                Assert.Equal(Color.DodgerBlue.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.02)).ToArgb())
+                Assert.Equal(Color.DimGray.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.5)).ToArgb())
+                Assert.Equal(Color.Black.ToArgb(), Panel.Pixel(display, x, CInt(display.Height * 0.75)).ToArgb())
+            End Sub)
     End Sub
 
     <Fact>

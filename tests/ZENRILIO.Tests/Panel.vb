@@ -33,12 +33,19 @@ Friend Module Panel
     End Function
 
     ''' <summary>
-    ''' Waits for the port scan to list the device stand-in, then clicks Open.
+    ''' Runs a test on the panel started and opened on the device stand-in, which the port scan
+    ''' lists, and closes the panel after it.
     ''' </summary>
-    Sub Connect(ByVal form As ZENRILIO.AWGControlPanel)
-        WaitFor(Function() form.COMPortsList.Items.Count > 0)
-        form.Button_OpenDevice.PerformClick()
-        Assert.True(ZENRILIO.Flag_AWGConnected)
+    Sub WithUnit(ByVal test As Action(Of ZENRILIO.AWGControlPanel))
+        Dim form As ZENRILIO.AWGControlPanel = Start()
+        Try
+            WaitFor(Function() form.COMPortsList.Items.Count > 0)
+            form.Button_OpenDevice.PerformClick()
+            Assert.True(ZENRILIO.Flag_AWGConnected)
+            test(form)
+        Finally
+            form.Close()
+        End Try
     End Sub
 
     ''' <summary>
