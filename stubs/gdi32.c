@@ -56,7 +56,8 @@ int CreateCompatibleDC(int hdc)
     return new_handle(DC);
 }
 
-/* The caller keeps the pixel address in a 32-bit int, so the memory must lie below 4 GiB. */
+/* The caller keeps the pixel address in a 32-bit int, which IntPtr widens with its sign: the
+ * memory must lie below 2 GiB. */
 static void *low_memory(size_t size)
 {
 #ifdef MAP_32BIT
