@@ -1,6 +1,6 @@
 /* Stand-in for the Windows GDI calls that IxmeVia imports from gdi32 (CreateCompatibleDC,
- * CreateDIBSection, SelectObject, DeleteObject, BitBlt). GDI is the renderer and can't be had
- * here: this keeps memory DCs and DIB sections as handles, and BitBlt draws nothing. */
+ * CreateDIBSection, SelectObject, DeleteObject, DeleteDC, BitBlt). GDI is the renderer and can't
+ * be had here: this keeps memory DCs and DIB sections as handles, and BitBlt draws nothing. */
 #define _GNU_SOURCE
 #include <stdint.h>
 #include <stdlib.h>
@@ -104,12 +104,21 @@ int SelectObject(int hdc, int handle)
     return before;
 }
 
+/* As in GDI, a DC is not an object that DeleteObject deletes: DeleteDC does. */
 int DeleteObject(int handle)
 {
     Object *o = object(handle, BITMAP);
-    if (o)
-        munmap(o->pixels, o->size);
-    else if (!(o = object(handle, DC)))
+    if (!o)
+        return 0;
+    munmap(o->pixels, o->size);
+    o->kind = FREE;
+    return 1;
+}
+
+int DeleteDC(int hdc)
+{
+    Object *o = object(hdc, DC);
+    if (!o)
         return 0;
     o->kind = FREE;
     return 1;

@@ -43,6 +43,9 @@ namespace IxmeVia
 		[DllImport("gdi32", ExactSpelling=true, CharSet=CharSet.Ansi, SetLastError=true, EntryPoint="DeleteObject")]
 		private static extern int DeleteObject(int hObject);
 
+		[DllImport("gdi32", ExactSpelling=true, CharSet=CharSet.Ansi, SetLastError=true, EntryPoint="DeleteDC")]
+		private static extern int DeleteDC(int hdc);
+
 		public DIBSection(int Width, int Height)
 		{
 			this.Create(Width, Height);
@@ -93,7 +96,7 @@ namespace IxmeVia
 					this.m_hBmpOld = DIBSection.SelectObject(this.m_hDC, this.m_hDIb);
 					return;
 				}
-				DIBSection.DeleteObject(this.m_hDC);
+				DIBSection.DeleteDC(this.m_hDC);
 				this.m_hDC = 0;
 			}
 		}
@@ -108,7 +111,7 @@ namespace IxmeVia
 					DIBSection.SelectObject(this.m_hDC, this.m_hBmpOld);
 					DIBSection.DeleteObject(this.m_hDIb);
 				}
-				DIBSection.DeleteObject(this.m_hDC);
+				DIBSection.DeleteDC(this.m_hDC);
 			}
 			this.m_hDC = 0;
 			this.m_hDIb = 0;
@@ -124,7 +127,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = value < 0 & value > 8192;
+				bool flag = value < 0 | value > 8192;
 				if (flag)
 				{
 					throw new ArgumentException("Invalid input value for property");
@@ -143,7 +146,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = value < 0 & value > 2048;
+				bool flag = value < 0 | value > 2048;
 				if (flag)
 				{
 					throw new ArgumentException("Invalid input value for property");

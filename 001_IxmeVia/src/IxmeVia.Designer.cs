@@ -73,6 +73,11 @@ namespace IxmeVia
 				{
 					this.components.Dispose();
 				}
+				if (disposing)
+				{
+					this._Finalize_();
+					this.Canvas.Dispose();
+				}
 			}
 			finally
 			{
@@ -199,6 +204,10 @@ namespace IxmeVia
 
 		private void _Initialize_()
 		{
+			if (this.Canvas != null)
+			{
+				this.Canvas.Dispose();
+			}
 			this.Canvas = new DIBSection(this.m_DisplayWidth, this.m_DisplayHeight);
 			bool flag = this.Flag_grInitialized;
 			if (flag)

@@ -39,7 +39,12 @@ Public Class DisplayTests
         Dim display As New IxmeVia.IxmeVia()
         Try
             form.Controls.Add(display)
+            Dim before As IxmeVia.DIBSection = display.Canvas
+            Dim beforeDC As IntPtr = before.hDC
             display.Size = New Size(40, 20)
+            ' The canvas for the new size replaces the old one, whose handles are let go.
+            Assert.Equal(IntPtr.Zero, before.hDC)
+            Assert.Equal(beforeDC, display.Canvas.hDC)
             form.Show()
             display.LoadNewColormap(colormap)
             display.SpecifyImageSource(pinned.AddrOfPinnedObject().ToInt64(), 4, 2)
