@@ -19,11 +19,12 @@ Partial Public Class AWGControlPanel
                 TextBox_Command.Text = strCommand
                 SendCommand()
 
-                ' Do...Loop While pumps events at least once, then spins until Flag_AnswerReceived
-                ' is True. Other form events, including button clicks, run during this wait, so
-                ' handlers can re-enter this code.
+                ' Do...Loop While pumps events once; SendCommand has already read the reply, so
+                ' without Flag_AnswerReceived none is coming. Other form events, including button
+                ' clicks, run during DoEvents, so handlers can re-enter this code.
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
 
                 strAns = TextBox_Answer.Text
@@ -75,6 +76,7 @@ Partial Public Class AWGControlPanel
                     SendCommand()
                     Do
                         Application.DoEvents()
+                        If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                     Loop While Flag_AnswerReceived = False
                     strAns = TextBox_Answer.Text
                     Do Until InStr(strAns, "  ") = 0
@@ -174,6 +176,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             ' Format with one argument just converts the reply text to a string.
             FirmwareVersion = Format(TextBox_Answer.Text)
@@ -189,6 +192,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             DeviceSerialNumber = Format(TextBox_Answer.Text)
             TextBox_AWGSN.Text = "SN:" & Format(DeviceSerialNumber, "")
@@ -207,6 +211,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             AO0Value = Format(TextBox_Answer.Text, "")
 
@@ -215,6 +220,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             AO1Value = Format(TextBox_Answer.Text, "")
 
@@ -223,6 +229,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             AO2Value = Format(TextBox_Answer.Text, "")
 
@@ -231,11 +238,12 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop While Flag_AnswerReceived = False
             AO3Value = Format(TextBox_Answer.Text, "")
 
             ' Cleared before setting the NumericUpDown values, because each assignment raises
-            ' ValueChanged. It is restored only after all four are set.
+            ' ValueChanged. It is restored after all four are set, or when one fails.
             Flag_SendCommand = False
             NumericUpDown_AO_0.Value = AO0Value
             Label_voltage_AO0.Text = Format(AO0Value / 4095.0F * 4.096F, "0.000") & " V"
@@ -247,6 +255,7 @@ Partial Public Class AWGControlPanel
             Label_voltage_AO3.Text = Format(AO3Value / 4095.0F * 4.096F, "0.000") & " V"
             Flag_SendCommand = True
         Catch ex As Exception
+            Flag_SendCommand = True
             HandelCommunicationError()
         End Try
     End Sub
@@ -332,6 +341,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI0Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(0, AIBufferIndex) = AI0Value
@@ -346,6 +356,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI1Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(1, AIBufferIndex) = AI1Value
@@ -358,6 +369,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI2Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(2, AIBufferIndex) = AI2Value
@@ -370,6 +382,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI3Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(3, AIBufferIndex) = AI3Value
@@ -382,6 +395,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI4Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(4, AIBufferIndex) = AI4Value
@@ -394,6 +408,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI5Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(5, AIBufferIndex) = AI5Value
@@ -406,6 +421,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI6Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(6, AIBufferIndex) = AI6Value
@@ -418,6 +434,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
                 Do
                     Application.DoEvents()
+                    If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
                 Loop While Flag_AnswerReceived = False
                 AI7Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(7, AIBufferIndex) = AI7Value

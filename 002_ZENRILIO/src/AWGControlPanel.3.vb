@@ -9,11 +9,12 @@ Partial Public Class AWGControlPanel
             GlobalVariables.CommandString = "di? " + Format(WhichBit, "")
             TextBox_Command.Text = GlobalVariables.CommandString
             SendCommand()
-            ' This pumps the message loop until the reply flag is set, so TextBox_Answer holds the
-            ' device's answer before it is parsed. Other control events and timer ticks can run
-            ' during the wait.
+            ' This pumps the message loop once. SendCommand has already read the reply, so without
+            ' the reply flag none is coming and nothing is parsed. Other control events and timer
+            ' ticks can run during DoEvents.
             Do
                 Application.DoEvents()
+                If GlobalVariables.Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until GlobalVariables.Flag_AnswerReceived = True
             Select Case WhichBit
                 Case 0
@@ -63,6 +64,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 Application.DoEvents()
+                If GlobalVariables.Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until GlobalVariables.Flag_AnswerReceived = True
             tempValue = Format(TextBox_Answer.Text, "")
             ' Setting Value outside the control's Minimum or Maximum throws, so the bit buffer is
@@ -241,19 +243,20 @@ Partial Public Class AWGControlPanel
             If OpenFileDialog.ShowDialog(Me) = DialogResult.OK Then
                 Dim filename As String
                 filename = OpenFileDialog.FileName
-                Dim reader As New IO.StreamReader(filename)
-                Dim i As Int32 = 0
-                Do
-                    ' Exactly 4096 lines are read, one sample per line, and extra lines are
-                    ' ignored. A line that fails to convert throws. The empty Catch then leaves
-                    ' the samples already loaded in place.
-                    WFM_Data(channel, i) = FitRange(reader.ReadLine())
-                    i = i + 1
-                Loop Until i = 4096
-                reader.Close()
+                Using reader As New IO.StreamReader(filename)
+                    Dim i As Int32 = 0
+                    Do
+                        ' Exactly 4096 lines are read, one sample per line, and extra lines are
+                        ' ignored. A line that fails to convert throws. The Catch then tells the
+                        ' user, and the samples already loaded stay in place.
+                        WFM_Data(channel, i) = FitRange(reader.ReadLine())
+                        i = i + 1
+                    Loop Until i = 4096
+                    reader.Close()
+                End Using
             End If
         Catch ex As Exception
-
+            MsgBox("The waveform file could not be loaded: " & ex.Message)
         End Try
 
     End Sub

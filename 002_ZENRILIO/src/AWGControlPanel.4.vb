@@ -262,6 +262,8 @@ Partial Public Class AWGControlPanel
             Button_TestAWG.Enabled = True
             Button_StopTest.Enabled = False
         Catch ex
+            Button_TestAWG.Enabled = True
+            Button_StopTest.Enabled = False
             MsgBox("AWG #" + Format(i) + "had problem")
         End Try
         Timer_Signal.Enabled = False
@@ -350,8 +352,8 @@ Partial Public Class AWGControlPanel
     End Sub
 
     ''' <summary>
-    ''' Sends "freqown?" and waits through DoEvents for Flag_AnswerReceived. If an exception is
-    ''' raised, it returns with Wfm_FreqOwn unchanged.
+    ''' Sends "freqown?" and pumps events once through DoEvents. Without Flag_AnswerReceived, or if
+    ''' another exception is raised, it returns with Wfm_FreqOwn unchanged.
     ''' </summary>
     Private Sub AWGGetFreqControl()
         Dim tempStr As String
@@ -363,6 +365,7 @@ Partial Public Class AWGControlPanel
             SendCommand()
             Do
                 System.Windows.Forms.Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until Flag_AnswerReceived
             Wfm_FreqOwn = Format(TextBox_Answer.Text)
         Catch Ex

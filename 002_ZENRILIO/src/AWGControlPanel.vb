@@ -21,12 +21,12 @@ Partial Public Class AWGControlPanel
     Private Sub SendCommand()
 
         Try
+            ' The flag is cleared before writing, so it reflects only this command's reply. An
+            ' empty reply, or a write or read that fails, leaves it False.
+            Flag_AnswerReceived = False
             SerialPort_AWG.WriteLine(TextBox_Command.Text)
             TextBox_CommandHistory.AppendText(TextBox_Command.Text & vbCrLf)
 
-            ' The flag is cleared before reading, so it reflects only this command's reply. An
-            ' empty reply leaves it False.
-            Flag_AnswerReceived = False
             Dim Answer As String
             Answer = SerialPort_AWG.ReadLine
 
@@ -87,7 +87,7 @@ Partial Public Class AWGControlPanel
             'Select the first channel by default
             ComboBox_WFMChannel.SelectedIndex = 0
 
-            ToolStripStatusLabel_DeviceConnection.Text = "AWG is connected"
+            If Flag_AWGConnected Then ToolStripStatusLabel_DeviceConnection.Text = "AWG is connected"
 
         Catch ex As Exception
             ' Any exception after the port opened also reaches here. The flags and button text
@@ -401,10 +401,11 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
 
-            ' This waits for Flag_AnswerReceived, which SendCommand sets only for a non-empty
-            ' reply. DoEvents keeps the form responsive while waiting.
+            ' SendCommand sets Flag_AnswerReceived only for a non-empty reply; without one this is a
+            ' communication error.
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until Flag_AnswerReceived
 
             WFM_Frequency(ch) = Format(TextBox_Answer.Text)
@@ -476,6 +477,7 @@ Partial Public Class AWGControlPanel
 
             Do
                 Application.DoEvents()
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until Flag_AnswerReceived
 
             ' The reply text becomes the channel count that Open_AWG uses to size the channel

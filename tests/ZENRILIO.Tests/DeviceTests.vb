@@ -53,9 +53,24 @@ Public Class DeviceTests
                     Assert.False(ZENRILIO.Flag_AWGConnected)
                     Assert.False(form.SerialPort_AWG.IsOpen)
                     Assert.Equal("Open", form.Button_OpenDevice.Text)
+
+                    ' Opening it again ends too, and does not claim a connection.
+                    Dim rescued As Boolean = False
+                    Dim deadline As Date = Date.Now.AddSeconds(10)
+                    Using watchdog As Timer = Panel.Later(Function() Date.Now > deadline,
+                        Sub()
+                            rescued = True
+                            ZENRILIO.Flag_AnswerReceived = True
+                        End Sub)
+                        form.Button_OpenDevice.PerformClick()
+                    End Using
+                    Assert.False(rescued, "Open waited for an answer that never came")
+                    Assert.False(ZENRILIO.Flag_AWGConnected)
+                    Assert.Equal("AWG communication error", form.ToolStripStatusLabel_DeviceConnection.Text)
+                    Assert.Equal("Open", form.Button_OpenDevice.Text)
                 Finally
                     Panel.SignalDevice("CONT")
-                    ' The unit now answers the command it missed; that late answer is taken off the line.
+                    ' The unit now answers the commands it missed; those late answers are taken off the line.
                     Threading.Thread.Sleep(500)
                     form.SerialPort_AWG.Open()
                     form.SerialPort_AWG.DiscardInBuffer()
