@@ -17,7 +17,7 @@ export LD_LIBRARY_PATH=$here/stubs/bin MONO_IOMAP=all
 screen() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a "$@"; fi; }
 case "${1:-}" in
     test | start) ;;
-    example) screen mono 001_IxmeVia/example/bin/Debug/net48/ImageExample.exe; exit ;;
+    example) screen mono IxmeVia/example/bin/Debug/net48/ImageExample.exe; exit ;;
     *) echo "usage: $0 test|start|example" >&2; exit 2 ;;
 esac
 
@@ -39,5 +39,5 @@ export AWG_DEVICE_PID=$device LD_PRELOAD=$here/stubs/bin/libptymodem.so
 if [ "$1" = test ]; then
     xvfb-run -a dotnet test AWG.slnx --no-build -nologo
 else
-    screen mono 002_ZENRILIO/src/bin/Debug/net48/ZENRILIO.exe
+    screen mono ZENRILIO/src/bin/Debug/net48/ZENRILIO.exe
 fi
