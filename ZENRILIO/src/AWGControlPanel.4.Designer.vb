@@ -1,4 +1,0 @@
-Partial Class AWGControlPanel
-    Inherits System.Windows.Forms.Form
-
-End Class
