@@ -5,7 +5,7 @@ Partial Public Class AWGControlPanel
 
     Private Sub ReadDIOPort_Bit(ByVal WhichBit As Int32)
         Try
-            Dim tempValue As Int32
+            Dim BitValue As Int32
             GlobalVariables.CommandString = "di? " + Format(WhichBit, "")
             TextBox_Command.Text = GlobalVariables.CommandString
             SendCommand()
@@ -20,33 +20,33 @@ Partial Public Class AWGControlPanel
                 Case 0
                     ' The reply text is converted implicitly to Int32. A non-numeric reply throws,
                     ' and the empty Catch then leaves this bit's buffer slot and time unchanged.
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO0.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO0.Text = Format(BitValue, "")
                 Case 1
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO1.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO1.Text = Format(BitValue, "")
                 Case 2
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO2.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO2.Text = Format(BitValue, "")
                 Case 3
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO3.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO3.Text = Format(BitValue, "")
                 Case 4
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO4.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO4.Text = Format(BitValue, "")
                 Case 5
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO5.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO5.Text = Format(BitValue, "")
                 Case 6
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO6.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO6.Text = Format(BitValue, "")
                 Case 7
-                    tempValue = Format(TextBox_Answer.Text, "")
-                    NumericUpDown_DIO7.Text = Format(tempValue, "")
+                    BitValue = Format(TextBox_Answer.Text, "")
+                    NumericUpDown_DIO7.Text = Format(BitValue, "")
             End Select
             ' The buffer is indexed by bit, then by sample slot. DIO_Time uses the same slot, so
             ' both must be written with the same DIOBufferIndex.
-            DIOBuffer(WhichBit, DIOBufferIndex) = tempValue
+            DIOBuffer(WhichBit, DIOBufferIndex) = BitValue
             ' This is the elapsed time in milliseconds since DIO_StartTime. DrawDIOSignals divides
             ' it by 1000 for its seconds labels.
             DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
@@ -58,7 +58,7 @@ Partial Public Class AWGControlPanel
 
     Private Sub ReadDIOPort_Byte()
         Try
-            Dim tempValue As Int32, i As Int32, tempValue2 As Int32
+            Dim ByteValue As Int32, i As Int32, BitValue As Int32
             GlobalVariables.CommandString = "dibyte?"
             TextBox_Command.Text = GlobalVariables.CommandString
             SendCommand()
@@ -66,18 +66,18 @@ Partial Public Class AWGControlPanel
                 Application.DoEvents()
                 If GlobalVariables.Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
             Loop Until GlobalVariables.Flag_AnswerReceived = True
-            tempValue = Format(TextBox_Answer.Text, "")
+            ByteValue = Format(TextBox_Answer.Text, "")
             ' Setting Value outside the control's Minimum or Maximum throws, so the bit buffer is
             ' not updated for an out-of-range reply.
-            NumericUpDown_DIOByte.Value = tempValue
+            NumericUpDown_DIOByte.Value = ByteValue
 
             ' This splits the byte into bits 0..7, least significant first. For example, 13 gives
             ' bits 1,0,1,1,0,0,0,0. Bits above 7 are dropped.
             For i = 0 To 7
-                tempValue2 = tempValue Mod 2
-                DIOBuffer(i, DIOBufferIndex) = tempValue2
+                BitValue = ByteValue Mod 2
+                DIOBuffer(i, DIOBufferIndex) = BitValue
                 ' calculate next bit
-                tempValue = (tempValue - tempValue2) / 2
+                ByteValue = (ByteValue - BitValue) / 2
             Next i
             DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
         Catch ex As Exception
@@ -87,32 +87,32 @@ Partial Public Class AWGControlPanel
 
     Private Sub WriteDIOPort_Bit(ByVal WhichBit As Int32)
         Try
-            Dim tempValue As Int32
+            Dim BitValue As Int32
             Select Case WhichBit
                 Case 0
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO0.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO0.Value)
                 Case 1
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO1.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO1.Value)
                 Case 2
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO2.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO2.Value)
                 Case 3
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO3.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO3.Value)
                 Case 4
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO4.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO4.Value)
                 Case 5
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO5.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO5.Value)
                 Case 6
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO6.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO6.Value)
                 Case 7
-                    tempValue = Convert.ToInt32(NumericUpDown_DIO7.Value)
+                    BitValue = Convert.ToInt32(NumericUpDown_DIO7.Value)
             End Select
             ' This builds "do= <bit> <value>", for example "do= 3 1".
-            GlobalVariables.CommandString = "do= " + Format(WhichBit, "") + " " + Format(tempValue, "")
+            GlobalVariables.CommandString = "do= " + Format(WhichBit, "") + " " + Format(BitValue, "")
             TextBox_Command.Text = GlobalVariables.CommandString
             ' Writes do not wait for an answer. The buffer records the value that was sent, not a
             ' read-back.
             SendCommand()
-            DIOBuffer(WhichBit, DIOBufferIndex) = tempValue
+            DIOBuffer(WhichBit, DIOBufferIndex) = BitValue
             DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
         Catch ex As Exception
 
@@ -121,20 +121,20 @@ Partial Public Class AWGControlPanel
 
     Private Sub WriteDIOPort_Byte()
         Try
-            Dim tempValue As Int32
-            Dim tempValue2 As Int32
+            Dim ByteValue As Int32
+            Dim BitValue As Int32
             Dim i As Int32
-            tempValue = Convert.ToInt32(NumericUpDown_DIOByte.Value)
-            GlobalVariables.CommandString = "dobyte= " + Format(tempValue, "")
+            ByteValue = Convert.ToInt32(NumericUpDown_DIOByte.Value)
+            GlobalVariables.CommandString = "dobyte= " + Format(ByteValue, "")
             TextBox_Command.Text = GlobalVariables.CommandString
             SendCommand()
             For i = 0 To 7
                 ' The remainder is subtracted before dividing, so "/" always yields a whole
                 ' Double. The conversion back to Int32 therefore never rounds. For example,
                 ' (13-1)/2 = 6.
-                tempValue2 = tempValue Mod 2
-                DIOBuffer(i, DIOBufferIndex) = tempValue2
-                tempValue = (tempValue - tempValue2) / 2
+                BitValue = ByteValue Mod 2
+                DIOBuffer(i, DIOBufferIndex) = BitValue
+                ByteValue = (ByteValue - BitValue) / 2
             Next i
             DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
         Catch ex As Exception
@@ -316,13 +316,13 @@ Partial Public Class AWGControlPanel
         AWGSetDutycycle(WFMChannel, Convert.ToDouble(NumericUpDown_Dutycycle.Value) / 100)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SaveWFM.Click
+    Private Sub Button_SaveWFM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_SaveWFM.Click
         If Flag_AWGConnected = False Then
             Exit Sub
         End If
         AWGSaveWFM()
     End Sub
-    Private Sub CheckBox_WFMOutputEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_WfmEnable.CheckedChanged
+    Private Sub CheckBox_WfmEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_WfmEnable.CheckedChanged
         If Flag_AWGConnected = False Then
             Exit Sub
         End If
@@ -365,7 +365,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = CommandString
             SendCommand()
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
     ''' <summary>
@@ -383,7 +383,7 @@ Partial Public Class AWGControlPanel
                 If answer = "AWG 2300" Or answer = "AWG2300" Then ToolStripStatusLabel_DeviceConnection.Text = "AWG connected"
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
         flag = UpdateCOMPortList()
 
@@ -392,7 +392,7 @@ Partial Public Class AWGControlPanel
     ''' Any command failure ends the session through Close_AWG, so the connected flag handlers check
     ''' no longer holds.
     ''' </summary>
-    Private Sub HandelCommunicationError()
+    Private Sub HandleCommunicationError()
         ToolStripStatusLabel_DeviceConnection.Text = "AWG communication error"
         Call Close_AWG()
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = CommandString
             SendCommand()
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 

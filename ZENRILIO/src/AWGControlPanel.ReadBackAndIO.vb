@@ -6,7 +6,7 @@ Partial Public Class AWGControlPanel
 
     ''' <summary>
     ''' Queries one channel's waveform settings and fills that channel's WFM_ arrays from the reply.
-    ''' Communication or conversion errors go to HandelCommunicationError.
+    ''' Communication or conversion errors go to HandleCommunicationError.
     ''' </summary>
     Private Sub ReadWfmParametersFromAWG(ByVal channel As Integer)
         Try
@@ -54,7 +54,7 @@ Partial Public Class AWGControlPanel
             ' Runs whether or not the reply was accepted.
             AWGGetFreqControl()
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -99,7 +99,7 @@ Partial Public Class AWGControlPanel
                 ProgressBar_WFM.Value = 100
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
 
     End Sub
@@ -122,7 +122,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class AWGControlPanel
                 SendCommand()
             End If
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -181,7 +181,7 @@ Partial Public Class AWGControlPanel
             ' Format with one argument just converts the reply text to a string.
             FirmwareVersion = Format(TextBox_Answer.Text)
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class AWGControlPanel
             DeviceSerialNumber = Format(TextBox_Answer.Text)
             TextBox_AWGSN.Text = "SN:" & Format(DeviceSerialNumber, "")
         Catch ex As Exception
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -256,7 +256,7 @@ Partial Public Class AWGControlPanel
             Flag_SendCommand = True
         Catch ex As Exception
             Flag_SendCommand = True
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class AWGControlPanel
     ''' that column already holds.
     ''' </summary>
     Private Sub ReadAIValues()
-        ' Errors here are swallowed rather than passed to HandelCommunicationError. A failure
+        ' Errors here are swallowed rather than passed to HandleCommunicationError. A failure
         ' leaves later channels and the timestamp for this index unwritten.
         Try
             If AI_CH_Enable(0) = True Then
@@ -452,7 +452,7 @@ Partial Public Class AWGControlPanel
     ''' <summary>
     ''' Only decides the mode for the next Read click. It does not affect a run already in progress.
     ''' </summary>
-    Private Sub CheckBox_ContinuousRead_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_ContinuousAI.CheckedChanged
+    Private Sub CheckBox_ContinuousAI_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_ContinuousAI.CheckedChanged
         Flag_AIReadContinuous = CheckBox_ContinuousAI.Checked
     End Sub
 

@@ -310,7 +310,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = tempStr
             SendCommand()
         Catch Ex
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -321,19 +321,16 @@ Partial Public Class AWGControlPanel
         End If
     End Sub
 
-    ''' <summary>
-    ''' The parameter named Delay carries the trigger width here.
-    ''' </summary>
-    Private Sub AWGSetTriggerWidth(ByVal Delay As Integer)
+    Private Sub AWGSetTriggerWidth(ByVal Width As Integer)
         Dim tempStr As String
         Dim Ex As System.Exception
 
         Try
-            tempStr = "trigwidth= " + Format(Delay)
+            tempStr = "trigwidth= " + Format(Width)
             TextBox_Command.Text = tempStr
             SendCommand()
         Catch Ex
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 
@@ -347,7 +344,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = tempStr
             SendCommand()
         Catch Ex
-            HandelCommunicationError()
+            HandleCommunicationError()
         End Try
     End Sub
 

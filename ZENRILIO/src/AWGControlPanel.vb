@@ -16,7 +16,7 @@ Partial Public Class AWGControlPanel
     ''' <summary>
     ''' Sends whatever is in TextBox_Command, adds it to the history and reads exactly one reply
     ''' line. Any write or read exception, including a read timeout, goes to
-    ''' HandelCommunicationError.
+    ''' HandleCommunicationError.
     ''' </summary>
     Private Sub SendCommand()
 
@@ -36,7 +36,7 @@ Partial Public Class AWGControlPanel
             End If
 
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -257,7 +257,7 @@ Partial Public Class AWGControlPanel
 
     End Sub
 
-    Private Sub PortChat_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub AWGControlPanel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Call Close_AWG()
 
@@ -316,7 +316,7 @@ Partial Public Class AWGControlPanel
 
 #End Region
 
-    Private Sub NumericUpDown_FreqIncrement_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown_WFMFreqIncrement.ValueChanged
+    Private Sub NumericUpDown_WFMFreqIncrement_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown_WFMFreqIncrement.ValueChanged
         WFM_FrequencyIncrement = NumericUpDown_WFMFreqIncrement.Value
         NumericUpDown_WFMFrequency.Increment = WFM_FrequencyIncrement
     End Sub
@@ -361,7 +361,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -375,7 +375,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -410,7 +410,7 @@ Partial Public Class AWGControlPanel
 
             WFM_Frequency(ch) = Format(TextBox_Answer.Text)
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -436,7 +436,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -449,7 +449,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -462,7 +462,7 @@ Partial Public Class AWGControlPanel
             TextBox_Command.Text = cmd
             Call SendCommand()
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -484,7 +484,7 @@ Partial Public Class AWGControlPanel
             ' list.
             NumChannel = Format(TextBox_Answer.Text)
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -499,7 +499,7 @@ Partial Public Class AWGControlPanel
             Call SendCommand()
 
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -513,7 +513,7 @@ Partial Public Class AWGControlPanel
             Call SendCommand()
 
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class AWGControlPanel
             Call SendCommand()
 
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
@@ -566,7 +566,7 @@ Partial Public Class AWGControlPanel
             End If
 
         Catch ex As Exception
-            Call HandelCommunicationError()
+            Call HandleCommunicationError()
         End Try
 
     End Sub
