@@ -6,16 +6,16 @@ Partial Public Class AWGControlPanel
     Private Sub ReadDIOPort_Bit(ByVal WhichBit As Int32)
         Try
             Dim BitValue As Int32
-            GlobalVariables.CommandString = "di? " + Format(WhichBit, "")
-            TextBox_Command.Text = GlobalVariables.CommandString
+            CommandString = "di? " + Format(WhichBit, "")
+            TextBox_Command.Text = CommandString
             SendCommand()
             ' This pumps the message loop once. SendCommand has already read the reply, so without
             ' the reply flag none is coming and nothing is parsed. Other control events and timer
             ' ticks can run during DoEvents.
             Do
                 Application.DoEvents()
-                If GlobalVariables.Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
-            Loop Until GlobalVariables.Flag_AnswerReceived = True
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
+            Loop Until Flag_AnswerReceived = True
             Select Case WhichBit
                 Case 0
                     ' The reply text is converted implicitly to Int32. A non-numeric reply throws,
@@ -49,7 +49,7 @@ Partial Public Class AWGControlPanel
             DIOBuffer(WhichBit, DIOBufferIndex) = BitValue
             ' This is the elapsed time in milliseconds since DIO_StartTime. DrawDIOSignals divides
             ' it by 1000 for its seconds labels.
-            DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
+            DIO_Time(DIOBufferIndex) = (Now() - DIO_StartTime).TotalMilliseconds
         Catch ex As Exception
 
         End Try
@@ -59,13 +59,13 @@ Partial Public Class AWGControlPanel
     Private Sub ReadDIOPort_Byte()
         Try
             Dim ByteValue As Int32, i As Int32, BitValue As Int32
-            GlobalVariables.CommandString = "dibyte?"
-            TextBox_Command.Text = GlobalVariables.CommandString
+            CommandString = "dibyte?"
+            TextBox_Command.Text = CommandString
             SendCommand()
             Do
                 Application.DoEvents()
-                If GlobalVariables.Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
-            Loop Until GlobalVariables.Flag_AnswerReceived = True
+                If Flag_AnswerReceived = False Then Throw New TimeoutException("The AWG gave no answer.")
+            Loop Until Flag_AnswerReceived = True
             ByteValue = Format(TextBox_Answer.Text, "")
             ' Setting Value outside the control's Minimum or Maximum throws, so the bit buffer is
             ' not updated for an out-of-range reply.
@@ -73,13 +73,13 @@ Partial Public Class AWGControlPanel
 
             ' This splits the byte into bits 0..7, least significant first. For example, 13 gives
             ' bits 1,0,1,1,0,0,0,0. Bits above 7 are dropped.
-            For i = 0 To 7
+            For i = 0 To DIOChannelNum - 1
                 BitValue = ByteValue Mod 2
                 DIOBuffer(i, DIOBufferIndex) = BitValue
                 ' calculate next bit
                 ByteValue = (ByteValue - BitValue) / 2
             Next i
-            DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
+            DIO_Time(DIOBufferIndex) = (Now() - DIO_StartTime).TotalMilliseconds
         Catch ex As Exception
 
         End Try
@@ -107,13 +107,13 @@ Partial Public Class AWGControlPanel
                     BitValue = Convert.ToInt32(NumericUpDown_DIO7.Value)
             End Select
             ' This builds "do= <bit> <value>", for example "do= 3 1".
-            GlobalVariables.CommandString = "do= " + Format(WhichBit, "") + " " + Format(BitValue, "")
-            TextBox_Command.Text = GlobalVariables.CommandString
+            CommandString = "do= " + Format(WhichBit, "") + " " + Format(BitValue, "")
+            TextBox_Command.Text = CommandString
             ' Writes do not wait for an answer. The buffer records the value that was sent, not a
             ' read-back.
             SendCommand()
             DIOBuffer(WhichBit, DIOBufferIndex) = BitValue
-            DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
+            DIO_Time(DIOBufferIndex) = (Now() - DIO_StartTime).TotalMilliseconds
         Catch ex As Exception
 
         End Try
@@ -125,10 +125,10 @@ Partial Public Class AWGControlPanel
             Dim BitValue As Int32
             Dim i As Int32
             ByteValue = Convert.ToInt32(NumericUpDown_DIOByte.Value)
-            GlobalVariables.CommandString = "dobyte= " + Format(ByteValue, "")
-            TextBox_Command.Text = GlobalVariables.CommandString
+            CommandString = "dobyte= " + Format(ByteValue, "")
+            TextBox_Command.Text = CommandString
             SendCommand()
-            For i = 0 To 7
+            For i = 0 To DIOChannelNum - 1
                 ' The remainder is subtracted before dividing, so "/" always yields a whole
                 ' Double. The conversion back to Int32 therefore never rounds. For example,
                 ' (13-1)/2 = 6.
@@ -136,7 +136,7 @@ Partial Public Class AWGControlPanel
                 DIOBuffer(i, DIOBufferIndex) = BitValue
                 ByteValue = (ByteValue - BitValue) / 2
             Next i
-            DIO_Time(DIOBufferIndex) = CDbl((Now() - DIO_StartTime).TotalMilliseconds)
+            DIO_Time(DIOBufferIndex) = (Now() - DIO_StartTime).TotalMilliseconds
         Catch ex As Exception
 
         End Try
@@ -231,7 +231,7 @@ Partial Public Class AWGControlPanel
     ''' This clamps a sample to 0..16383, the full scale DrawAWGWaveform assumes.
     ''' </summary>
     Private Function FitRange(ByVal x As Single) As Single
-        If x > 16383 Then Return 16383
+        If x > MaxDACValue Then Return MaxDACValue
         If x < 0 Then Return 0
         Return x
     End Function
@@ -251,7 +251,7 @@ Partial Public Class AWGControlPanel
                         ' user, and the samples already loaded stay in place.
                         WFM_Data(channel, i) = FitRange(reader.ReadLine())
                         i = i + 1
-                    Loop Until i = 4096
+                    Loop Until i = TotalWfmPoints
                     reader.Close()
                 End Using
             End If
@@ -374,7 +374,6 @@ Partial Public Class AWGControlPanel
     ''' not.
     ''' </summary>
     Private Sub Timer_CheckCOM_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_CheckCOM.Tick
-        Dim flag As Boolean
         Try
             If Flag_AWGConnected Then
                 SerialPort_AWG.WriteLine("mdnm?")
@@ -385,7 +384,7 @@ Partial Public Class AWGControlPanel
         Catch ex As Exception
             HandleCommunicationError()
         End Try
-        flag = UpdateCOMPortList()
+        UpdateCOMPortList()
 
     End Sub
     ''' <summary>
@@ -431,7 +430,7 @@ Partial Public Class AWGControlPanel
         ' set at the end of each draw routine.
         If DisplayMode <> 0 Then ' update axis symbol only when mode switch
             Label_X0.Text = "0"
-            Label_X1.Text = Format(4095, "")
+            Label_X1.Text = Format(TotalWfmPoints - 1, "")
             Label_XCaption.Text = "Waveform Points"
             Label_Y0.Text = "0"
             Label_Y1.Text = "1"
@@ -459,13 +458,13 @@ Partial Public Class AWGControlPanel
                 g = ChannelColor(k).G
                 b = ChannelColor(k).B
 
-                For i = 0 To 4095
+                For i = 0 To TotalWfmPoints - 1
                     ' This spreads points 0..4095 over the full width, so point 4095 lands at
                     ' Width.
-                    X0 = i / 4095 * MainDisplay.Width
+                    X0 = i / (TotalWfmPoints - 1) * MainDisplay.Width
                     ' This maps 0..16383 onto 2%..98% of the height. With a height of 500, 0 maps
                     ' to 10 and 16383 maps to 490.
-                    Y0 = (WFM_Data(k, i) / 16383 * 0.96 + 0.02) * MainDisplay.Height
+                    Y0 = (WFM_Data(k, i) / WFM_FullScaleNumber * 0.96 + 0.02) * MainDisplay.Height
                     ' Point 0 only seeds X1/Y1. Each later point draws a segment back to the
                     ' previous one.
                     If i > 0 Then MainDisplay.Canvas.Line(X0, Y0, X1, Y1, r, g, b)
@@ -516,7 +515,7 @@ Partial Public Class AWGControlPanel
         XP0 = AIBufferDepth - AIBufferIndex - 1
 
 
-        For j = 0 To 7
+        For j = 0 To AIChannelNum - 1
             If AI_CH_Enable(j) Then
                 r = ChannelColor(j).R
                 g = ChannelColor(j).G
@@ -527,11 +526,11 @@ Partial Public Class AWGControlPanel
                     ' where slot Depth-1 is drawn.
                     If i = 0 Then
                         X1 = ((XP0 + AIBufferDepth - 1) Mod AIBufferDepth) / (AIBufferDepth - 1) * MainDisplay.Width
-                        Y1 = (AIBuffer(j, AIBufferDepth - 1) / 1023 * 0.96 + 0.02) * MainDisplay.Height
+                        Y1 = (AIBuffer(j, AIBufferDepth - 1) / AI_FullScaleNumber * 0.96 + 0.02) * MainDisplay.Height
                     End If
                     X0 = ((XP0 + i) Mod AIBufferDepth) / (AIBufferDepth - 1) * MainDisplay.Width
                     ' Analog samples 0..1023 use the same 2%..98% mapping, labelled 0V to 3.3V.
-                    Y0 = (AIBuffer(j, i) / 1023 * 0.96 + 0.02) * MainDisplay.Height
+                    Y0 = (AIBuffer(j, i) / AI_FullScaleNumber * 0.96 + 0.02) * MainDisplay.Height
                     ' No line is drawn into x = 0. That point is the oldest sample, and its
                     ' predecessor is the newest one at the right edge, so this avoids a line
                     ' across the whole plot.
@@ -568,9 +567,9 @@ Partial Public Class AWGControlPanel
         r = Color.DimGray.R
         g = Color.DimGray.G
         b = Color.DimGray.B
-        For i = 0 To 7
+        For i = 0 To DIOChannelNum - 1
             ' This draws eight lanes, one per DIO bit.
-            Y0 = MainDisplay.Height / 8 * i
+            Y0 = MainDisplay.Height / DIOChannelNum * i
             MainDisplay.Canvas.Line(0, Y0, MainDisplay.Width, Y0, r, g, b)
         Next i
 
@@ -578,7 +577,7 @@ Partial Public Class AWGControlPanel
         XP0 = DIOBufferDepth - DIOBufferIndex - 1
 
 
-        For j = 0 To 7
+        For j = 0 To DIOChannelNum - 1
             r = ChannelColor(j).R
             g = ChannelColor(j).G
             b = ChannelColor(j).B

@@ -70,7 +70,7 @@ Partial Public Class AWGControlPanel
             If channel >= 0 And channel < AWGChannelNum Then
                 ' addr steps by 8 from the start address, so the last request starts at start +
                 ' 4088.
-                For addr = WFM_StartAddress(channel) To WFM_StartAddress(channel) + 4096 - 1 Step 8
+                For addr = WFM_StartAddress(channel) To WFM_StartAddress(channel) + TotalWfmPoints - 1 Step 8
                     strCommand = "wfmdata? " & Format(addr, "")
                     TextBox_Command.Text = strCommand
                     SendCommand()
@@ -94,7 +94,7 @@ Partial Public Class AWGControlPanel
                     End If
                     ' The last block gives 4088 / 4096 * 100 = 99.8, so the bar is set to 100
                     ' explicitly afterwards.
-                    ProgressBar_WFM.Value = (addr - WFM_StartAddress(channel)) / 4096.0 * 100
+                    ProgressBar_WFM.Value = (addr - WFM_StartAddress(channel)) / TotalWfmPoints * 100
                 Next
                 ProgressBar_WFM.Value = 100
             End If
@@ -116,7 +116,7 @@ Partial Public Class AWGControlPanel
                 AO0Value = NumericUpDown_AO_0.Value
                 ' A 12-bit code maps to 0..4.096 V. For example, 1000 gives 1000 / 4095 * 4.096 =
                 ' 1.000 V, and 4095 gives 4.096 V.
-                Label_voltage_AO0.Text = Format(AO0Value / 4095.0F * 4.096F, "0.000") & " V"
+                Label_voltage_AO0.Text = Format(AO0Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
                 CommandString = "ao= 0 " & Format(AO0Value, "")
                 TextBox_Command.Text = CommandString
                 SendCommand()
@@ -130,7 +130,7 @@ Partial Public Class AWGControlPanel
         Try
             If Flag_SendCommand = True Then
                 AO1Value = NumericUpDown_AO_1.Value
-                Label_voltage_AO1.Text = Format(AO1Value / 4095.0F * 4.096F, "0.000") & " V"
+                Label_voltage_AO1.Text = Format(AO1Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
                 CommandString = "ao= 1 " & Format(AO1Value, "")
                 TextBox_Command.Text = CommandString
                 SendCommand()
@@ -144,7 +144,7 @@ Partial Public Class AWGControlPanel
         Try
             If Flag_SendCommand = True Then
                 AO2Value = NumericUpDown_AO_2.Value
-                Label_voltage_AO2.Text = Format(AO2Value / 4095.0F * 4.096F, "0.000") & " V"
+                Label_voltage_AO2.Text = Format(AO2Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
                 CommandString = "ao= 2 " & Format(AO2Value, "")
                 TextBox_Command.Text = CommandString
                 SendCommand()
@@ -158,7 +158,7 @@ Partial Public Class AWGControlPanel
         Try
             If Flag_SendCommand = True Then
                 AO3Value = NumericUpDown_AO_3.Value
-                Label_voltage_AO3.Text = Format(AO3Value / 4095.0F * 4.096F, "0.000") & " V"
+                Label_voltage_AO3.Text = Format(AO3Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
                 CommandString = "ao= 3 " & Format(AO3Value, "")
                 TextBox_Command.Text = CommandString
                 SendCommand()
@@ -246,13 +246,13 @@ Partial Public Class AWGControlPanel
             ' ValueChanged. It is restored after all four are set, or when one fails.
             Flag_SendCommand = False
             NumericUpDown_AO_0.Value = AO0Value
-            Label_voltage_AO0.Text = Format(AO0Value / 4095.0F * 4.096F, "0.000") & " V"
+            Label_voltage_AO0.Text = Format(AO0Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
             NumericUpDown_AO_1.Value = AO1Value
-            Label_voltage_AO1.Text = Format(AO1Value / 4095.0F * 4.096F, "0.000") & " V"
+            Label_voltage_AO1.Text = Format(AO1Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
             NumericUpDown_AO_2.Value = AO2Value
-            Label_voltage_AO2.Text = Format(AO2Value / 4095.0F * 4.096F, "0.000") & " V"
+            Label_voltage_AO2.Text = Format(AO2Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
             NumericUpDown_AO_3.Value = AO3Value
-            Label_voltage_AO3.Text = Format(AO3Value / 4095.0F * 4.096F, "0.000") & " V"
+            Label_voltage_AO3.Text = Format(AO3Value / AOFullScale * AOFullScaleVoltage, "0.000") & " V"
             Flag_SendCommand = True
         Catch ex As Exception
             Flag_SendCommand = True
@@ -323,7 +323,7 @@ Partial Public Class AWGControlPanel
             AI_Time(i) = 0
         Next
         ' Eight rows, one per AI channel, each AIBufferDepth samples long.
-        ReDim AIBuffer(0 To 7, 0 To AIBufferDepth - 1)
+        ReDim AIBuffer(0 To AIChannelNum - 1, 0 To AIBufferDepth - 1)
     End Sub
 
 
@@ -348,7 +348,7 @@ Partial Public Class AWGControlPanel
                 TextBox_AI0_Value.Text = Format(AI0Value, "")
                 ' A 10-bit reading is scaled as count / 1024 * 3.3 V. For example, 512 shows 1.65
                 ' V and 1023 shows 3.30 V.
-                Label_voltage_AI0.Text = Format(AI0Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI0.Text = Format(AI0Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(1) = True Then
                 CommandString = "ai? 1"
@@ -361,7 +361,7 @@ Partial Public Class AWGControlPanel
                 AI1Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(1, AIBufferIndex) = AI1Value
                 TextBox_AI1_Value.Text = Format(AI1Value, "")
-                Label_voltage_AI1.Text = Format(AI1Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI1.Text = Format(AI1Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(2) = True Then
                 CommandString = "ai? 2"
@@ -374,7 +374,7 @@ Partial Public Class AWGControlPanel
                 AI2Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(2, AIBufferIndex) = AI2Value
                 TextBox_AI2_Value.Text = Format(AI2Value, "")
-                Label_voltage_AI2.Text = Format(AI2Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI2.Text = Format(AI2Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(3) = True Then
                 CommandString = "ai? 3"
@@ -387,7 +387,7 @@ Partial Public Class AWGControlPanel
                 AI3Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(3, AIBufferIndex) = AI3Value
                 TextBox_AI3_Value.Text = Format(AI3Value, "")
-                Label_voltage_AI3.Text = Format(AI3Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI3.Text = Format(AI3Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(4) = True Then
                 CommandString = "ai? 4"
@@ -400,7 +400,7 @@ Partial Public Class AWGControlPanel
                 AI4Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(4, AIBufferIndex) = AI4Value
                 TextBox_AI4_Value.Text = Format(AI4Value, "")
-                Label_voltage_AI4.Text = Format(AI4Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI4.Text = Format(AI4Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(5) = True Then
                 CommandString = "ai? 5"
@@ -413,7 +413,7 @@ Partial Public Class AWGControlPanel
                 AI5Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(5, AIBufferIndex) = AI5Value
                 TextBox_AI5_Value.Text = Format(AI5Value, "")
-                Label_voltage_AI5.Text = Format(AI5Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI5.Text = Format(AI5Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(6) = True Then
                 CommandString = "ai? 6"
@@ -426,7 +426,7 @@ Partial Public Class AWGControlPanel
                 AI6Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(6, AIBufferIndex) = AI6Value
                 TextBox_AI6_Value.Text = Format(AI6Value, "")
-                Label_voltage_AI6.Text = Format(AI6Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI6.Text = Format(AI6Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
             If AI_CH_Enable(7) = True Then
                 CommandString = "ai? 7"
@@ -439,7 +439,7 @@ Partial Public Class AWGControlPanel
                 AI7Value = Format(TextBox_Answer.Text, "")
                 AIBuffer(7, AIBufferIndex) = AI7Value
                 TextBox_AI7_Value.Text = Format(AI7Value, "")
-                Label_voltage_AI7.Text = Format(AI7Value / 1024.0 * 3.3F, "0.00") & " V"
+                Label_voltage_AI7.Text = Format(AI7Value / 1024.0 * AI_FullScaleVoltage, "0.00") & " V"
             End If
 
             ' The timestamp is taken after all enabled channels are read. It is in milliseconds
@@ -599,7 +599,7 @@ Partial Public Class AWGControlPanel
         For i = 0 To DIOBufferDepth - 1
             DIO_Time(i) = 0
         Next
-        ReDim DIOBuffer(0 To 7, 0 To DIOBufferDepth - 1)
+        ReDim DIOBuffer(0 To DIOChannelNum - 1, 0 To DIOBufferDepth - 1)
     End Sub
 
 

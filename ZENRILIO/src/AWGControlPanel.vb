@@ -295,16 +295,16 @@ Partial Public Class AWGControlPanel
         WFM_Display(2) = True
         WFM_Display(3) = True
 
-        For i As Integer = 0 To 7
+        For i As Integer = 0 To DIOChannelNum - 1
             ' The display is split into 8 equal bands, one per DIO bit. With a height of 400, bit
             ' 3 spans 150 to 200, and its bar is 80% of the band, 40.
-            DIO_Bit_Bot(i) = MainDisplay.Height / 8 * i
-            DIO_Bit_Top(i) = MainDisplay.Height / 8 * (i + 1)
+            DIO_Bit_Bot(i) = MainDisplay.Height / DIOChannelNum * i
+            DIO_Bit_Top(i) = MainDisplay.Height / DIOChannelNum * (i + 1)
         Next
 
         ' This is the width of one buffered DIO sample across the display.
         DIO_Bit_Width = MainDisplay.Width / DIOBufferDepth
-        DIO_Bit_Height = MainDisplay.Height / 8 * 0.8
+        DIO_Bit_Height = MainDisplay.Height / DIOChannelNum * 0.8
 
     End Sub
 
@@ -544,7 +544,7 @@ Partial Public Class AWGControlPanel
                 Dim address As Integer
                 ' The 4096 samples go out as 512 commands of 8 samples each, addressed from the
                 ' channel's start. Channel 1 with i = 16 gives address 4112.
-                For i As Integer = 0 To 4095 Step 8
+                For i As Integer = 0 To TotalWfmPoints - 1 Step 8
                     address = i + WFM_StartAddress(channel)
                     cmd = "wfmdata= " & Format(address) & " " & Format(WFM_Data(channel, i)) & " " & _
                                         Format(WFM_Data(channel, i + 1)) & " " & _
@@ -559,7 +559,7 @@ Partial Public Class AWGControlPanel
 
                     ' The last i is 4088, which gives about 99.8 and rounds to 100. DoEvents lets
                     ' the bar repaint between commands.
-                    ProgressBar_WFM.Value = i / 4095 * 100
+                    ProgressBar_WFM.Value = i / (TotalWfmPoints - 1) * 100
                     Application.DoEvents()
                 Next
                 ProgressBar_WFM.Value = 100
