@@ -1,7 +1,5 @@
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 using System;
-using System.Runtime.CompilerServices;
 using System.Runtime.InteropServices;
 
 namespace IxmeVia
@@ -14,7 +12,7 @@ namespace IxmeVia
 
 		private int pBytesPerScanLine;
 
-		private int m_hDIb;
+		private int m_hDib;
 
 		private int m_hBmpOld;
 
@@ -55,7 +53,7 @@ namespace IxmeVia
 		{
 			// Each 24-bit row takes 3 bytes per pixel, rounded up to a multiple of 4 as DIB rows
 			// require; a width of 5 gives 15 bytes, stored as 16.
-			int num = checked(lWidth * 3 + 3) & -4;
+			int bytesPerScanLine = checked(lWidth * 3 + 3) & -4;
 			// Strings.Len of a structure returns its size in bytes, so biSize is the header length
 			// that GDI checks.
 			this.m_tBI.bmiHeader.biSize = Strings.Len(this.m_tBI.bmiHeader);
@@ -65,18 +63,18 @@ namespace IxmeVia
 			this.m_tBI.bmiHeader.biHeight = lHeight;
 			this.m_tBI.bmiHeader.biPlanes = 1;
 			this.m_tBI.bmiHeader.biBitCount = 24;
-			this.m_tBI.bmiHeader.biCompression = 0;
-			this.m_tBI.bmiHeader.biSizeImage = checked(num * this.m_tBI.bmiHeader.biHeight);
+			this.m_tBI.bmiHeader.biCompression = DIBSection.BI_RGB;
+			this.m_tBI.bmiHeader.biSizeImage = checked(bytesPerScanLine * this.m_tBI.bmiHeader.biHeight);
 			// GDI allocates the pixel memory and writes its address into m_lPtr, which Line, Clear
 			// and BitmapDataPtr then use directly.
-			hDib = DIBSection.CreateDIBSection(lHDC, ref this.m_tBI, 0, ref this.m_lPtr, 0, 0);
+			hDib = DIBSection.CreateDIBSection(lHDC, ref this.m_tBI, DIBSection.DIB_RGB_COLORS, ref this.m_lPtr, 0, 0);
 			if (hDib != 0)
 			{
 				// The cached size and stride change only on success, so after a failure they still
 				// describe the previous bitmap.
 				this.pWidth = this.m_tBI.bmiHeader.biWidth;
 				this.pHeight = this.m_tBI.bmiHeader.biHeight;
-				this.pBytesPerScanLine = num;
+				this.pBytesPerScanLine = bytesPerScanLine;
 			}
 			return hDib != 0;
 		}
@@ -89,11 +87,11 @@ namespace IxmeVia
 			this.m_hDC = DIBSection.CreateCompatibleDC(0);
 			if (this.m_hDC != 0)
 			{
-				if (this.CreateDIB(this.m_hDC, lWidth, lHeight, ref this.m_hDIb))
+				if (this.CreateDIB(this.m_hDC, lWidth, lHeight, ref this.m_hDib))
 				{
 					// The old bitmap handle is kept so that Dispose can select it back before
 					// deleting the DIB.
-					this.m_hBmpOld = DIBSection.SelectObject(this.m_hDC, this.m_hDIb);
+					this.m_hBmpOld = DIBSection.SelectObject(this.m_hDC, this.m_hDib);
 					return;
 				}
 				DIBSection.DeleteDC(this.m_hDC);
@@ -106,15 +104,15 @@ namespace IxmeVia
 			// Every handle is reset to zero afterwards, so a second call does nothing.
 			if (this.m_hDC != 0)
 			{
-				if (this.m_hDIb != 0)
+				if (this.m_hDib != 0)
 				{
 					DIBSection.SelectObject(this.m_hDC, this.m_hBmpOld);
-					DIBSection.DeleteObject(this.m_hDIb);
+					DIBSection.DeleteObject(this.m_hDib);
 				}
 				DIBSection.DeleteDC(this.m_hDC);
 			}
 			this.m_hDC = 0;
-			this.m_hDIb = 0;
+			this.m_hDib = 0;
 			this.m_hBmpOld = 0;
 			this.m_lPtr = 0;
 		}
@@ -127,8 +125,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = value < 0 | value > 8192;
-				if (flag)
+				if (value < 0 | value > 8192)
 				{
 					throw new ArgumentException("Invalid input value for property");
 				}
@@ -146,8 +143,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = value < 0 | value > 2048;
-				if (flag)
+				if (value < 0 | value > 2048)
 				{
 					throw new ArgumentException("Invalid input value for property");
 				}

@@ -1,10 +1,8 @@
-using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.Drawing;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 
 namespace IxmeVia
@@ -68,8 +66,7 @@ namespace IxmeVia
 		{
 			try
 			{
-				bool flag = disposing & this.components != null;
-				if (flag)
+				if (disposing && this.components != null)
 				{
 					this.components.Dispose();
 				}
@@ -111,8 +108,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = this.Width != value;
-				if (flag)
+				if (this.Width != value)
 				{
 					base.Width = value;
 					this.m_DisplayWidth = this.Width;
@@ -129,8 +125,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = this.Height != value;
-				if (flag)
+				if (this.Height != value)
 				{
 					base.Height = value;
 					this.m_DisplayHeight = this.Height;
@@ -147,8 +142,7 @@ namespace IxmeVia
 			}
 			set
 			{
-				bool flag = this.Size != value;
-				if (flag)
+				if (this.Size != value)
 				{
 					base.Size = value;
 					this.m_DisplayWidth = base.Width;
@@ -176,15 +170,12 @@ namespace IxmeVia
 			this.InitializeComponent();
 			this.m_DisplayWidth = base.Width;
 			this.m_DisplayHeight = base.Height;
-			int num = 0;
-			do
+			for (int i = 0; i <= 255; i++)
 			{
-				this.m_Colormap[3 * num] = (byte)num;
-				this.m_Colormap[3 * num + 1] = (byte)num;
-				this.m_Colormap[3 * num + 2] = (byte)num;
-				num++;
+				this.m_Colormap[3 * i] = (byte)i;
+				this.m_Colormap[3 * i + 1] = (byte)i;
+				this.m_Colormap[3 * i + 2] = (byte)i;
 			}
-			while (num <= 255);
 			this._Initialize_();
 		}
 
@@ -209,22 +200,20 @@ namespace IxmeVia
 				this.Canvas.Dispose();
 			}
 			this.Canvas = new DIBSection(this.m_DisplayWidth, this.m_DisplayHeight);
-			bool flag = this.Flag_grInitialized;
-			if (flag)
+			if (this.Flag_grInitialized)
 			{
 				this.gr.ReleaseHdc();
 				this.gr.Dispose();
 			}
 			this.gr = base.CreateGraphics();
 			this.DisplayhDC = this.gr.GetHdc().ToInt32();
-			this.DisplayImage = new byte[checked(this.m_DisplayWidth * this.m_DisplayHeight - 1 + 1)];
+			this.DisplayImage = new byte[checked(this.m_DisplayWidth * this.m_DisplayHeight)];
 			this.Flag_grInitialized = true;
 		}
 
 		public void _Finalize_()
 		{
-			bool flag = this.Flag_grInitialized;
-			if (flag)
+			if (this.Flag_grInitialized)
 			{
 				this.gr.ReleaseHdc();
 				this.gr.Dispose();
@@ -234,10 +223,9 @@ namespace IxmeVia
 
 		public void Render()
 		{
-			bool flag = this.Flag_grInitialized;
-			if (flag)
+			if (this.Flag_grInitialized)
 			{
-				LORVARA_APIs.BitBlt(this.DisplayhDC, 0, 0, this.Canvas.Width, this.Canvas.Height, this.Canvas.hDC.ToInt32(), 0, 0, 13369376);
+				LORVARA_APIs.BitBlt(this.DisplayhDC, 0, 0, this.Canvas.Width, this.Canvas.Height, this.Canvas.hDC.ToInt32(), 0, 0, (int)RasterOp.vbSrcCopy);
 			}
 		}
 
@@ -251,14 +239,12 @@ namespace IxmeVia
 
 		public void DisplaySourceImage()
 		{
-			bool flag = this.Flag_SizeChanged;
-			if (flag)
+			if (this.Flag_SizeChanged)
 			{
 				this.Flag_SizeChanged = false;
 				this._Initialize_();
 			}
-			bool flag2 = this.m_DisplayWidth > 0 & this.m_DisplayHeight > 0 & this.m_SourceImagePtr != 0L;
-			if (flag2)
+			if (this.m_DisplayWidth > 0 && this.m_DisplayHeight > 0 && this.m_SourceImagePtr != 0L)
 			{
 				LORVARA_APIs.DIB_TransformImage(ref this.DisplayImage[0], this.m_DisplayWidth, this.m_DisplayHeight, this.m_SourceImagePtr, 0, 0, this.m_SourceWidth, this.m_SourceHeight);
 				this.UpdateScreenBuffer(ref this.DisplayImage, this.m_DisplayWidth, this.m_DisplayHeight);
@@ -268,20 +254,17 @@ namespace IxmeVia
 
 		public void UpdateScreenBuffer(ref byte[] DisplayBuffer, int Width, int Height)
 		{
-			int num = LORVARA_APIs.DIB_UpdateData(this.Canvas.BitmapDataPtr.ToInt64(), this.Canvas.Height, this.Canvas.BytesPerScanLine, ref DisplayBuffer[0], Height, Width, this.Flag_FlipImageVertical, ref this.m_Colormap[0]);
+			LORVARA_APIs.DIB_UpdateData(this.Canvas.BitmapDataPtr.ToInt64(), this.Canvas.Height, this.Canvas.BytesPerScanLine, ref DisplayBuffer[0], Height, Width, this.Flag_FlipImageVertical, ref this.m_Colormap[0]);
 		}
 
 		public void LoadNewColormap(ref byte[] NewColormap)
 		{
-			int num = 0;
-			do
+			for (int i = 0; i <= 255; i++)
 			{
-				this.m_Colormap[num * 3] = NewColormap[num * 3];
-				this.m_Colormap[num * 3 + 1] = NewColormap[num * 3 + 1];
-				this.m_Colormap[num * 3 + 2] = NewColormap[num * 3 + 2];
-				num++;
+				this.m_Colormap[i * 3] = NewColormap[i * 3];
+				this.m_Colormap[i * 3 + 1] = NewColormap[i * 3 + 1];
+				this.m_Colormap[i * 3 + 2] = NewColormap[i * 3 + 2];
 			}
-			while (num <= 255);
 		}
 	}
 }

@@ -1,13 +1,11 @@
 namespace IxmeVia
 {
 	using System.Runtime.InteropServices;
-	using Microsoft.VisualBasic.CompilerServices;
 
 	/// <summary>
 	/// Holds the native calls made by this project
 	/// </summary>
-	[StandardModule()]
-	sealed class LORVARA_APIs
+	static class LORVARA_APIs
 	{
 		/// <summary>
 		/// Draws a single line on the display
